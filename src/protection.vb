@@ -23,6 +23,24 @@ Public Class protection
     Private dtime2 As Date
     Private dtime3 As Date
 
+    Public Sub New()
+        InitializeComponent()
+        accesTexte = New textes
+        adresseProtect = "C:\VALVOTRO\Protection"
+        nomfich1 = adresseProtect & "\code.txt"
+        nomfich2 = adresseProtect & "\clef.txt"
+        nomfich3 = adresseProtect & "\essais.txt"
+        nomfich5 = adresseProtect & "\fichier5.txt"
+        nomfich6 = adresseProtect & "\fichier6.txt"
+        nomfich7 = adresseProtect & "\fichier7.txt"
+        nomfich8 = adresseProtect & "\fichier8.txt"
+        nomfich9 = adresseProtect & "\fichier9.txt"
+        nomfich10 = adresseProtect & "\fichier10.txt"
+        nomfich11 = adresseProtect & "\fichier11.txt"
+        dtime1 = New Date(2008, 1, 15)
+        dtime2 = New Date(2008, 6, 15)
+        dtime3 = New Date(2008, 11, 15)
+    End Sub
 
     Private Sub protection_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
