@@ -313,8 +313,7 @@ Partial Public Class Form1
             Dim ini As String
             Dim actuelle As DateTime
             ini = Nothing
-            ' ini is Nothing here, so the name passed is just "VALVOTRO.ini".
-            ini = tx.mot(ini + "VALVOTRO.ini", 1)
+            ini = tx.mot(0, Adresse + "VALVOTRO.ini")
             actuelle = Now
             If Not (System.IO.File.Exists(ini & "\" & actuelle.Year & ".sav")) Then
                 ' Day is always at least 1, so this copies Encours.sav to the year's file on the
