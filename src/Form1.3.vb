@@ -272,6 +272,7 @@ Partial Public Class Form1
 
     Private Sub ReInitTimer()
         ' Appellée par l'editiondial pour redémarrer le timer à zero si une addition est enregistrée
+        If Temps = 0 Then Exit Sub ' pas de reconnexion après inactivité
         Timer1.Stop()
         Timer1.Interval = Temps ' On set le temps du timer avec le tps rentré dans lanmero
         Timer1.Start()

@@ -1,0 +1,12 @@
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.VALVOTRO.Form1
+        End Sub
+
+    End Class
+
+End Namespace
