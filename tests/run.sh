@@ -1,0 +1,20 @@
+#!/bin/bash
+# Builds the program and its tests, then runs them with Mono under Xvfb, the stand-in for
+# Windows folders preloaded (stubs/).
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build VALVOTRO.Tests.vbproj -nologo -v q
+out=bin/Debug/net48
+gcc -shared -fPIC -o "$out/winfolders.so" ../stubs/winfolders.c -ldl -lpthread
+runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
+cd "$out"
+set +e
+LD_PRELOAD="$PWD/winfolders.so" xvfb-run -a mono "$runner" VALVOTRO.Tests.dll -noshadow -xml resultats.xml
+rc=$?
+set -e
+python3 - <<'PY' || true
+import xml.etree.ElementTree as E
+a = E.parse("resultats.xml").getroot().find("assembly")
+print(f"{int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors', 0))} failed, {a.get('skipped')} skipped")
+PY
+exit $rc
