@@ -12,6 +12,7 @@ Public Class Banc
     Public Const A As String = "C:\VALVOTRO\"
     Public ReadOnly Dossier As String
     Public ReadOnly Messages As New List(Of String)
+    Private ReadOnly erreurs As New List(Of Exception)
     Private ReadOnly reponses As New Queue(Of DialogResult)
     Private ReadOnly actions As New Dictionary(Of Type, Queue(Of Action(Of Form)))
     Private ReadOnly traites As New HashSet(Of Form)
@@ -20,7 +21,7 @@ Public Class Banc
     Public Sub New()
         Dossier = Path.Combine(Path.GetTempPath(), "valvotro-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Dossier)
-        For Each f In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "VALVOTRO"))
+        For Each f In Directory.GetFiles(Path.Combine(Path.GetDirectoryName(GetType(Banc).Assembly.Location), "VALVOTRO"))
             File.Copy(f, Path.Combine(Dossier, A & Path.GetFileName(f)))
         Next
         Environment.CurrentDirectory = Dossier
@@ -69,7 +70,14 @@ Public Class Banc
             ElseIf actions.ContainsKey(f.GetType()) AndAlso actions(f.GetType()).Count > 0 Then
                 traites.Add(f)
                 Dim action = actions(f.GetType()).Dequeue()
-                f.BeginInvoke(New Action(Sub() action(f)))
+                f.BeginInvoke(New Action(Sub()
+                                             Try
+                                                 action(f)
+                                             Catch ex As Exception
+                                                 erreurs.Add(ex)
+                                                 f.Close()
+                                             End Try
+                                         End Sub))
                 Exit For
             End If
         Next
@@ -82,6 +90,7 @@ Public Class Banc
         Dim f1 As New VALVOTRO.Form1
         f1.Show()
         Activer(f1)
+        Messages.Clear()
         Return f1
     End Function
 
@@ -126,6 +135,7 @@ Public Class Banc
             Directory.Delete(Dossier, True)
         Catch
         End Try
+        If erreurs.Count > 0 Then Throw erreurs(0)
     End Sub
 
 End Class

@@ -8,8 +8,9 @@ out=bin/Debug/net48
 gcc -shared -fPIC -o "$out/winfolders.so" ../stubs/winfolders.c -ldl -lpthread
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 cd "$out"
+rm -f resultats.xml
 set +e
-LD_PRELOAD="$PWD/winfolders.so" xvfb-run -a mono "$runner" VALVOTRO.Tests.dll -noshadow -xml resultats.xml
+LD_PRELOAD="$PWD/winfolders.so" xvfb-run -a mono "$runner" VALVOTRO.Tests.dll -noshadow -noappdomain -xml resultats.xml
 rc=$?
 set -e
 python3 - <<'PY' || true
