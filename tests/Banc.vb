@@ -16,6 +16,7 @@ Public Class Banc
     Private ReadOnly reponses As New Queue(Of DialogResult)
     Private ReadOnly actions As New Dictionary(Of Type, Queue(Of Action(Of Form)))
     Private ReadOnly traites As New HashSet(Of Form)
+    Private ReadOnly vus As New List(Of Form)
     Private WithEvents minuterie As New Timer With {.Interval = 20}
 
     Public Sub New()
@@ -59,6 +60,9 @@ Public Class Banc
 
     Private Sub minuterie_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles minuterie.Tick
         traites.RemoveWhere(Function(f) Not f.Visible)
+        For Each f As Form In Application.OpenForms
+            If Not vus.Contains(f) Then vus.Add(f)
+        Next
         For Each f As Form In Application.OpenForms
             If Not f.Visible OrElse Not f.Modal OrElse traites.Contains(f) Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then
@@ -127,9 +131,15 @@ Public Class Banc
 
     Public Sub Dispose() Implements IDisposable.Dispose
         minuterie.Stop()
-        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+        For Each f As Form In Application.OpenForms
+            If Not vus.Contains(f) Then vus.Add(f)
+        Next
+        vus.Reverse()
+        For Each f In vus
             f.Dispose()
         Next
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         Environment.CurrentDirectory = Path.GetTempPath()
         Try
             Directory.Delete(Dossier, True)

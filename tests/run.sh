@@ -3,7 +3,7 @@
 # Windows folders preloaded (stubs/).
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build VALVOTRO.Tests.vbproj -nologo -v q
+dotnet build VALVOTRO.Tests.vbproj -nologo -v q -clp:ErrorsOnly
 out=bin/Debug/net48
 gcc -shared -fPIC -o "$out/winfolders.so" ../stubs/winfolders.c -ldl -lpthread
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
