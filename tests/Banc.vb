@@ -77,6 +77,7 @@ Public Class Banc
                 f.BeginInvoke(New Action(Sub()
                                              Try
                                                  action(f)
+                                                 traites.Remove(f)
                                              Catch ex As Exception
                                                  erreurs.Add(ex)
                                                  f.Close()
@@ -94,7 +95,7 @@ Public Class Banc
         Dim f1 As New VALVOTRO.Form1
         f1.Show()
         Activer(f1)
-        Messages.Clear()
+        Messages.Remove("Clef non validée, vous êtes en période d'essai")
         Return f1
     End Function
 
@@ -136,6 +137,7 @@ Public Class Banc
         Next
         vus.Reverse()
         For Each f In vus
+            If TypeOf f Is VALVOTRO.Form1 Then CType(f, VALVOTRO.Form1).Timer1.Stop()
             f.Dispose()
         Next
         GC.Collect()

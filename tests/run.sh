@@ -10,7 +10,7 @@ runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tool
 cd "$out"
 rm -f resultats.xml
 set +e
-LD_PRELOAD="$PWD/winfolders.so" xvfb-run -a mono "$runner" VALVOTRO.Tests.dll -noshadow -noappdomain -xml resultats.xml
+LD_PRELOAD="$PWD/winfolders.so" timeout 1200 xvfb-run -a mono "$runner" VALVOTRO.Tests.dll -noshadow -noappdomain -xml resultats.xml
 rc=$?
 set -e
 python3 - <<'PY' || true
