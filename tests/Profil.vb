@@ -1,0 +1,100 @@
+''' <summary>Job 10: the Profils dialog, opened from the Paramétres menu.</summary>
+Public Class Profil
+
+    Private Shared Function Ouvrir(ByVal b As Banc, ByVal action As Action(Of VALVOTRO.Profils)) As VALVOTRO.Form1
+        Dim f = b.Demarrer()
+        b.Quand(Of VALVOTRO.Profils)(Sub(p)
+                                         action(p)
+                                         p.Close()
+                                     End Sub)
+        f.ProfilsToolStripMenuItem.PerformClick()
+        Return f
+    End Function
+
+    Private Shared Sub Cellule(ByVal p As VALVOTRO.Profils, ByVal nom As String, ByVal touche As String, ByVal code As String)
+        p.TextBox1.Text = nom
+        p.TextBox2.Text = touche
+        p.TextBox3.Text = code
+    End Sub
+
+    Private Shared Sub Nouveau(ByVal p As VALVOTRO.Profils, ByVal cellules As Integer)
+        p.ComboBox1.Text = "Nouveau"
+        p.NumericUpDown1.Value = cellules
+        p.Button7.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Un_nouveau_profil_rempli_cellule_par_cellule_est_sauve()
+        Using b As New Banc
+            Dim f = Ouvrir(b, Sub(p)
+                                  Nouveau(p, 2)
+                                  Cellule(p, "Lympho", "l", "LYM")
+                                  p.CheckBox4.Checked = True
+                                  p.CheckBox5.Checked = True
+                                  p.Button1.PerformClick()
+                                  Cellule(p, "Neutro", "n", "PNN")
+                                  p.CheckBox4.Checked = False
+                                  p.CheckBox5.Checked = False
+                                  p.CheckBox1.Checked = True
+                                  p.CheckBox2.Checked = True
+                                  p.CheckBox3.Checked = True
+                                  p.NumericUpDown2.Value = 100
+                                  p.TextBox5.Text = "Normal"
+                                  p.Button5.PerformClick()
+                                  p.Button3.PerformClick()
+                              End Sub)
+            Assert.Equal({"Le profil n'existe pas, il sera créé lors de la validation", "Profil sauvegardé"}, b.Messages.Select(Function(m) m.Trim()))
+            Assert.Equal({"Nouveau|2|Lympho|l|LYM|NIR|Neutro|n|PNN|THC|100|", "SansDoublon"}, File.ReadAllLines(Banc.A & "Nouveau.prf").Where(Function(l) l <> ""))
+            Assert.Equal("Normal", b.Lire("Nouveau.com").TrimEnd())
+            Assert.Contains("Nouveau", f.ComboBox1.Items.Cast(Of Object).Select(Function(o) CStr(o)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Une_cellule_incomplete_ou_en_double_et_une_limite_sans_valeur_sont_refusees()
+        Using b As New Banc
+            Ouvrir(b, Sub(p)
+                          Nouveau(p, 2)
+                          p.Button1.PerformClick()
+                          Cellule(p, "A", "a", "C1")
+                          p.Button1.PerformClick()
+                          Cellule(p, "B", "a", "C2")
+                          p.Button3.PerformClick()
+                          Cellule(p, "A", "b", "C2")
+                          p.Button3.PerformClick()
+                          Cellule(p, "B", "b", "")
+                          p.Button3.PerformClick()
+                          Cellule(p, "B", "b", "C1")
+                          p.Button3.PerformClick()
+                          Cellule(p, "B", "b", "C2")
+                          p.CheckBox3.Checked = True
+                          p.Button3.PerformClick()
+                      End Sub)
+            Assert.Equal({"Le profil n'existe pas, il sera créé lors de la validation",
+                          "Indiquez le nom de la cellule",
+                          "La touche de la cellule existe déjà dans ce profil",
+                          "Le nom de cellule existe déjà dans ce profil",
+                          "Indiquez le code SIL de la cellule",
+                          "Le code SIL de la cellule existe déjà dans ce profil",
+                          "Vous avez activé un blocage de comptage, rentrez une valeur max !"}, b.Messages.Select(Function(m) m.Trim()))
+            Assert.Null(b.Lire("Nouveau.prf"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Extraire_ecrit_profil_txt_et_Supprimer_efface_le_profil()
+        Using b As New Banc
+            Ouvrir(b, Sub(p)
+                          p.ComboBox1.Text = "Formule"
+                          p.Button7.PerformClick()
+                          p.Button9.PerformClick()
+                          p.Button8.PerformClick()
+                      End Sub)
+            Dim extrait = File.ReadAllLines(Banc.A & "profil.txt")
+            Assert.Equal({"Profil : Formule", "", "Nombre de cellules : 5", "", "Cellule        : Neutrophiles", "Touche Clavier : n", "Code SIL       : PNN", "Envoyer si null: Non", "Exclure du total:Non", "Reference 100%:Non"}, extrait.Take(10))
+            Assert.Equal(5, extrait.Count(Function(l) l.StartsWith("Cellule")))
+            Assert.Null(b.Lire("Formule.prf"))
+        End Using
+    End Sub
+
+End Class
