@@ -1,0 +1,36 @@
+''' <summary>The rules of textes and listes that the jobs read their files through.</summary>
+Public Class Fichiers
+
+    <Fact>
+    Public Sub Textes_lit_les_champs_et_les_lignes()
+        Using b As New Banc
+            Dim tx As New VALVOTRO.textes
+            b.Ecrire("t.txt", "a|b|c" & vbCrLf & "" & vbCrLf & "d|e" & vbCrLf & "a|b|c" & vbCrLf)
+            Assert.Equal("b", tx.mot(1, Banc.A & "t.txt"))
+            Assert.Equal(Banc.A & "t.txt", tx.mot(7, Banc.A & "t.txt"))
+            Assert.Null(tx.mot(0, Banc.A & "absent.txt"))
+            Assert.Equal("d|e", tx.lirex(Banc.A & "t.txt", 3))
+            Assert.Equal("a|b|c", tx.lirex(Banc.A & "t.txt", 9))
+            Assert.Equal("d|e", tx.lignemot(0, "d", Banc.A & "t.txt"))
+            Assert.False(tx.estvide(Banc.A & "t.txt"))
+            b.Ecrire("vide.txt", vbCrLf & vbCrLf)
+            Assert.True(tx.estvide(Banc.A & "vide.txt"))
+            tx.supprimmeLigne(Banc.A & "t.txt", "a|b|c")
+            Assert.Equal({"", "d|e"}, File.ReadAllLines(Banc.A & "t.txt"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Les_noms_de_fichiers_d_un_type_se_listent_sans_extension()
+        Using b As New Banc
+            b.Ecrire("Autre.prf", "Autre|0|0|")
+            b.Ecrire("Formule.com", "x")
+            b.Ecrire("Sous\Cache.prf", "x")
+            Dim liste As New ComboBox
+            Dim ls As New VALVOTRO.listes
+            ls.chargeNomFichiers(".prf", "C:\VALVOTRO", liste)
+            Assert.Equal({"Autre", "Formule"}, liste.Items.Cast(Of Object).Select(Function(o) CStr(o)).OrderBy(Function(s) s))
+        End Using
+    End Sub
+
+End Class
