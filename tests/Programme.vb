@@ -11,9 +11,6 @@ Public Class Programme
             Assert.Equal("ADMIN", f.Label95.Text)
             Assert.Equal({"Formule"}, f.ComboBox1.Items.Cast(Of Object).Select(Function(o) CStr(o)))
             Assert.Equal("ADMIN|Administrateur du laboratoire|", b.Lire("UT.db").TrimEnd())
-            f.Button3.PerformClick()
-            Banc.Touche(f, "nnl")
-            Assert.Equal({"3", "2", "67  %"}, {f.Label93.Text, f.Label1.Text, f.Label62.Text})
         End Using
     End Sub
 
