@@ -7,15 +7,17 @@ Public Class Archives
     Dim tx As New textes
     Dim ls As New listes
     Dim adresse As String = "C:\VALVOTRO\"
+    Dim Dossier As String
     Dim FicArchive As String
 
     Private Sub Archives_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ListBox1.Items.Clear()
-        ls.chargeNomFichiers(".sav", tx.mot(0, adresse & "VALVOTRO.ini"), ComboBox1)
+        Dossier = tx.mot(0, adresse & "VALVOTRO.ini")
+        ls.chargeNomFichiers(".sav", Dossier, ComboBox1)
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
-        FicArchive = tx.mot(0, adresse & "VALVOTRO.ini") & "\" & ComboBox1.Text & ".sav"
+        FicArchive = Dossier & "\" & ComboBox1.Text & ".sav"
         ls.chargementListe(FicArchive, ListBox1)
     End Sub
 
