@@ -58,11 +58,16 @@ Public Class Banc
                                 End Sub)
     End Sub
 
-    Private Sub minuterie_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles minuterie.Tick
-        traites.RemoveWhere(Function(f) Not f.Visible)
+    ''' <summary>Keeps every form shown, so that Dispose can release them, message boxes first.</summary>
+    Private Sub Noter()
         For Each f As Form In Application.OpenForms
             If Not vus.Contains(f) Then vus.Add(f)
         Next
+    End Sub
+
+    Private Sub minuterie_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles minuterie.Tick
+        traites.RemoveWhere(Function(f) Not f.Visible)
+        Noter()
         For Each f As Form In Application.OpenForms
             If Not f.Visible OrElse Not f.Modal OrElse traites.Contains(f) Then Continue For
             If f.GetType().Name = "MessageBoxForm" Then
@@ -132,9 +137,7 @@ Public Class Banc
 
     Public Sub Dispose() Implements IDisposable.Dispose
         minuterie.Stop()
-        For Each f As Form In Application.OpenForms
-            If Not vus.Contains(f) Then vus.Add(f)
-        Next
+        Noter()
         vus.Reverse()
         For Each f In vus
             If TypeOf f Is VALVOTRO.Form1 Then CType(f, VALVOTRO.Form1).Timer1.Stop()
