@@ -436,6 +436,7 @@ Partial Public Class Form1
         init()
         ReInitTimer()
         AfficheOpe()
+        InitPermissions()
 
     End Sub
 

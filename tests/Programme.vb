@@ -26,8 +26,10 @@ Public Class Programme
             b.Connexion("5678")
             f.ChangerDutilisateurToolStripMenuItem.PerformClick()
             Assert.Equal("TECH", f.Label95.Text)
-            f.Button3.PerformClick()
             Assert.False(f.MenuStrip1.Items(0).Visible)
+            b.Connexion("1234")
+            f.ChangerDutilisateurToolStripMenuItem.PerformClick()
+            Assert.True(f.MenuStrip1.Items(0).Visible)
         End Using
     End Sub
 
