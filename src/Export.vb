@@ -48,7 +48,7 @@ Public Class Export
         ' EstSauf stays 1 after a save until init runs again, so the same result is not appended
         ' twice.
         If EstSauf = 0 Then
-            ActiveForm.Cursor = Cursors.WaitCursor
+            Me.Cursor = Cursors.WaitCursor
             Call sauveResu()
             ' Each non-empty comment that is not yet in the profile list is offered for adding.
             If ComboBox4.Text <> vbNullString Then Call AjoutComm(ComboBox4)
@@ -57,7 +57,7 @@ Public Class Export
             If ComboBox7.Text <> vbNullString Then Call AjoutComm(ComboBox7)
             If ComboBox8.Text <> vbNullString Then Call AjoutComm(ComboBox8)
             EstSauf = 1
-            ActiveForm.Cursor = Cursors.Default
+            Me.Cursor = Cursors.Default
         Else
             MessageBox.Show("Le résultat a déja été sauvegardé", "Attention", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
@@ -66,17 +66,17 @@ Public Class Export
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
-        ActiveForm.Cursor = Cursors.WaitCursor
+        Me.Cursor = Cursors.WaitCursor
 
         If Not VerifChamps() Then Exit Sub
 
-        ActiveForm.Cursor = Cursors.WaitCursor
+        Me.Cursor = Cursors.WaitCursor
         ' Exporting saves the record first if the Save button has not been used.
         If EstSauf = 0 Then Call sauveResu()
 
         Exportation()
 
-        ActiveForm.Cursor = Cursors.Default
+        Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub init()

@@ -127,10 +127,10 @@ Public Class Banc
     End Function
     Private Shared affichage As IntPtr
 
-    ''' <summary>Gives the form the keyboard focus, which Form.ActiveForm reads where no window manager runs.</summary>
+    ''' <summary>Gives the form the keyboard focus, which Form.ActiveForm reads where no window manager runs; Nothing leaves no window with it.</summary>
     Public Shared Sub Activer(ByVal f As Form)
         If affichage = IntPtr.Zero Then affichage = XOpenDisplay(IntPtr.Zero)
-        XSetInputFocus(affichage, f.Handle, 1, IntPtr.Zero)
+        XSetInputFocus(affichage, If(f Is Nothing, IntPtr.Zero, f.Handle), 1, IntPtr.Zero)
         XSync(affichage, False)
         Application.DoEvents()
     End Sub

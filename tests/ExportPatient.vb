@@ -44,6 +44,21 @@ Public Class ExportPatient
     End Sub
 
     <Fact>
+    Public Sub Sauver_et_Transmettre_sans_fenetre_active_laissent_le_programme_continuer()
+        Using b As New Banc
+            Compter(b, Sub(e)
+                           Patient(e, "DUPONT", "Jean", "07", "05", "1980", "T1")
+                           Banc.Activer(Nothing)
+                           e.Button2.PerformClick()
+                           Banc.Activer(Nothing)
+                           e.Button3.PerformClick()
+                       End Sub)
+            Assert.Contains("|T1|DUPONT|Jean|07|05|1980|Formule|", b.Lire("Encours.sav"))
+            Assert.Single(Directory.GetFiles(".", "C:\VALVOTRO\SIL\VALVOTRO_*.txt"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Les_champs_du_patient_sont_refuses_dans_l_ordre_avec_les_regles_de_date()
         Using b As New Banc
             Compter(b, Sub(e)
