@@ -232,10 +232,8 @@ Partial Public Class Form1
                         z = listelabelValeur(j)
                         z.Enabled = False
                     End If
-                    ' A modifier longer than one character must also have a third one. Otherwise
-                    ' Chars(2) throws, and NbrCellMax and SansDoublon are skipped for this
-                    ' profile.
-                    If TabLettre(j).chars(2) = "R" Then
+                    ' The reference flag is the third character, when there is one.
+                    If TabLettre(j).length > 2 AndAlso TabLettre(j).chars(2) = "R" Then
                         ' The index is one-based so that 0 can mean "no reference" (see the
                         ' Changer branch). If several categories carry "R", the last one wins.
                         i_Ref100 = j + 1
@@ -298,6 +296,7 @@ Partial Public Class Form1
                 If tx.estvide(AdressePRF & "\" & ComboBox1.Text & ".prf") = True Then
                     MessageBox.Show("Rien à charger", "Attention", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Me.Close()
+                    Exit Sub
                 End If
 
                 ' This must run before chargeBloc, which relies on the nbrprf set here.

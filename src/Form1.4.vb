@@ -33,7 +33,7 @@ Partial Public Class Form1
     Private cLabelRef As Label
     Private iRef As Integer
 
-    Private Declare Ansi Function sndPlaySound Lib "WINMM.DLL" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Long) As Long
+    Private Declare Ansi Function sndPlaySound Lib "WINMM.DLL" Alias "sndPlaySoundA" (ByVal lpszSoundName As String, ByVal uFlags As Integer) As Integer
 
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents Button3 As System.Windows.Forms.Button
@@ -43,9 +43,6 @@ Partial Public Class Form1
     Private Sub Key_press(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Try
 
-            ' Counts are saved before this key is applied, so the stored line is one keystroke
-            ' behind. That is why ChargeDernierResu subtracts one from the total.
-            SauvResu()
             ReInitTimer()
             iRef = Integer.Parse(Label93.Text)
             If Button3.Text = "Changer" Then
@@ -108,6 +105,10 @@ Partial Public Class Form1
                 If e.KeyChar = ChrW(Asc(listelabelLettre.Item(i).text)) Then
                     SonTouche()
                     If listeGroup.Item(i).visible = True Then
+                        ' Counts are saved only for a key that is counted, before it is applied, so
+                        ' the stored line is one keystroke behind. That is why ChargeDernierResu
+                        ' subtracts one from the total.
+                        SauvResu()
                         ' With late binding the text is added as a number, so "5" becomes "6".
                         listelabelValeur.Item(i).Text = Integer.Parse(listelabelValeur.Item(i).Text + 1).ToString
 
@@ -178,6 +179,7 @@ Partial Public Class Form1
             Dim fichier As Integer
             Dim sep() As String
             Dim c() As Char = {"|"c}
+            Dim bHorsTotal As Boolean
             fichier = FreeFile()
             file = "C:\VALVOTRO\LANMERO.tmp"
             strResu = Nothing
@@ -194,6 +196,8 @@ Partial Public Class Form1
                             ' missing one and the remaining labels keep their values.
                             sep = strResu.Split(c)
                             For i = 0 To 29
+                                ' A key on a label left out of the total did not add to it.
+                                If listelabelValeur.Item(i).text <> sep(i) And Not listelabelValeur.Item(i).enabled Then bHorsTotal = True
                                 listelabelValeur.Item(i).text = sep(i)
                             Next
                         Catch
@@ -201,8 +205,11 @@ Partial Public Class Form1
                     End If
                 End If
                 Try
-                    ' Subtracts the one keystroke that the snapshot is behind.
-                    If CDbl(Label93.Text) <> 0 Then
+                    ' Subtracts the one keystroke that the snapshot is behind. With a reference cell
+                    ' the total is that cell's count again.
+                    If i_Ref100 > 0 Then
+                        Label93.Text = listelabelValeur.Item(i_Ref100 - 1).Text
+                    ElseIf CDbl(Label93.Text) <> 0 And Not bHorsTotal Then
                         Label93.Text = (Integer.Parse(Label93.Text) - 1).ToString
                     End If
                 Catch ex As Exception

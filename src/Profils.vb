@@ -58,6 +58,7 @@ Public Class Profils
         If Not (ComboBox1.Items.Contains(ComboBox1.Text)) Then
             MessageBox.Show(" Le profil n'existe pas, il sera créé lors de la validation", "Attention", MessageBoxButtons.OK, MessageBoxIcon.Information, _
                                 MessageBoxDefaultButton.Button1, MessageBoxOptions.ServiceNotification)
+            ListBox1.Items.Clear()
             ChargeNewprofile()
 
         Else
@@ -232,6 +233,7 @@ Public Class Profils
             ' nothing from the previous profile carries over.
             objprofile = Nothing
             objCellule = Nothing
+            i_Ref100 = 0
             desProfile = tx.lire1(AdressePRF & "\" & NomDuProfile & ".prf")
             Try
                 ' The second line of the file holds "SansDoublon" when the no-duplicate option was
@@ -246,6 +248,7 @@ Public Class Profils
             Else
                 iSansDoublon = 0
             End If
+            SansDouble = iSansDoublon
 
             objprofile.NomProfil = tx.mot2(0, desProfile)
             objprofile.NombreCellules = tx.mot2(1, desProfile)
@@ -264,7 +267,7 @@ Public Class Profils
                 ' Lettre is three letters: T/N keep if zero, H/I exclude from total, R/C 100%
                 ' reference. i_Ref100 keeps the 1-based number of the reference cell, with 0
                 ' meaning none.
-                If objCellule.Lettre(2) = "R" Then
+                If Mid(objCellule.Lettre, 3, 1) = "R" Then
                     i_Ref100 = i + 1
                 End If
                 objprofile.TabCellule(i) = objCellule
@@ -298,17 +301,17 @@ Public Class Profils
             TextBox1.Text = objprofile.TabCellule(0).NomCellule
             TextBox2.Text = objprofile.TabCellule(0).Touche
             TextBox3.Text = objprofile.TabCellule(0).CodeSil
-            If objprofile.TabCellule(0).Lettre(0) = "T" Then
+            If Mid(objprofile.TabCellule(0).Lettre, 1, 1) = "T" Then
                 CheckBox1.Checked = True
             Else
                 CheckBox1.Checked = False
             End If
-            If objprofile.TabCellule(0).Lettre(1) = "H" Then
+            If Mid(objprofile.TabCellule(0).Lettre, 2, 1) = "H" Then
                 CheckBox2.Checked = True
             Else
                 CheckBox2.Checked = False
             End If
-            If objprofile.TabCellule(0).Lettre(2) = "R" Then
+            If Mid(objprofile.TabCellule(0).Lettre, 3, 1) = "R" Then
                 CheckBox4.Checked = True
                 CheckBox4.Enabled = True
                 CheckBox5.Enabled = True
@@ -331,11 +334,12 @@ Public Class Profils
                 End If
             End If
 
-            Button1.Visible = True
+            Button1.Visible = objprofile.NombreCellules > 1
             Button8.Enabled = True
             Button9.Enabled = True
         Catch ex As Exception
             tx.Log(FicLog, "Profils - ChargerProfils")
+            Throw
         End Try
 
 
@@ -344,6 +348,7 @@ Public Class Profils
     Private Sub ChargeNewprofile()
         Dim i As Integer = 0
         i_Ref100 = 0
+        SansDouble = 0
         Try
 
 
@@ -405,13 +410,11 @@ Public Class Profils
                 If ComboBox1.Items.Contains(ComboBox1.Text) Then
 
                     ' When the count drops, the array is cut to the new size and the view moves to
-                    ' the index held in NombreCellules. Here NombreCellules stores the last index
-                    ' (Value - 1), not the count. SauvCellule sets it back to the count before
-                    ' saving.
+                    ' the last cell kept. NombreCellules holds the count, as SauvCellule sets it.
                     If NumericUpDown1.Value < objprofile.NombreCellules Then
                         ReDim Preserve objprofile.TabCellule(NumericUpDown1.Value)
-                        objprofile.NombreCellules = NumericUpDown1.Value - 1
-                        AfficheCellule(objprofile.NombreCellules)
+                        objprofile.NombreCellules = NumericUpDown1.Value
+                        AfficheCellule(objprofile.NombreCellules - 1)
                         Exit Sub
                     End If
                     If NumericUpDown1.Value > objprofile.NombreCellules Then
@@ -428,7 +431,7 @@ Public Class Profils
 
 
                         Next
-                        objprofile.NombreCellules = NumericUpDown1.Value - 1
+                        objprofile.NombreCellules = NumericUpDown1.Value
                         ' Shows the cell already on screen again. TextBox4 is 1-based, so 1 is
                         ' subtracted to get the index.
                         AfficheCellule(Integer.Parse(TextBox4.Text) - 1)
@@ -646,9 +649,12 @@ Public Class Profils
             End If
 
             ' Counts saves done with the no-duplicate box checked. Any value above 0 makes
-            ' sauvProfile append the "SansDoublon" line.
+            ' sauvProfile append the "SansDoublon" line. Saving the reference cell with the box
+            ' unchecked sets it back to 0.
             If CheckBox5.Checked Then
                 SansDouble = SansDouble + 1
+            ElseIf CheckBox4.Checked Then
+                SansDouble = 0
             End If
 
         Catch ex As Exception
@@ -669,17 +675,17 @@ Public Class Profils
             TextBox2.Text = objprofile.TabCellule(i).Touche
             TextBox3.Text = objprofile.TabCellule(i).CodeSil
 
-            If objprofile.TabCellule(i).Lettre(0) = "T" Then
+            If Mid(objprofile.TabCellule(i).Lettre, 1, 1) = "T" Then
                 CheckBox1.Checked = True
             Else
                 CheckBox1.Checked = False
             End If
-            If objprofile.TabCellule(i).Lettre(1) = "H" Then
+            If Mid(objprofile.TabCellule(i).Lettre, 2, 1) = "H" Then
                 CheckBox2.Checked = True
             Else
                 CheckBox2.Checked = False
             End If
-            If objprofile.TabCellule(i).Lettre(2) = "R" Then
+            If Mid(objprofile.TabCellule(i).Lettre, 3, 1) = "R" Then
                 CheckBox4.Checked = True
                 CheckBox4.Enabled = True
                 CheckBox5.Enabled = True
@@ -745,7 +751,7 @@ Public Class Profils
                 ' Every stored cell is checked, not just the one on screen. A cell never opened in
                 ' the panel has empty fields and fails here.
                 If VerifCellulenum(i) = False Then
-                    MessageBox.Show(" Problème de paramétrage de la cellule " & i & " ", "Attention", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show(" Problème de paramétrage de la cellule " & i + 1 & " ", "Attention", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Return (False)
                 End If
             Next
@@ -916,10 +922,9 @@ Public Class Profils
 
 
 
-            ' Unlike the load and save code, the fields are read from the file under adresse, not
-            ' AdressePRF.
-            Dim strnom As String = tx.mot(0, adresse & ComboBox1.Text & ".prf")
-            Dim strnbr As String = tx.mot(1, adresse & ComboBox1.Text & ".prf")
+            ' Like the load and save code, the fields are read from the file under AdressePRF.
+            Dim strnom As String = tx.mot(0, AdressePRF & "\" & ComboBox1.Text & ".prf")
+            Dim strnbr As String = tx.mot(1, AdressePRF & "\" & ComboBox1.Text & ".prf")
 
             tx.initFic(fic)
             tx.ecrire(fic, "Profil : " & strnom)
@@ -931,20 +936,20 @@ Public Class Profils
             ' 4. For 2 cells, i is 2 and then 6, and the next value of 10 passes the limit of 8.
             For i = 2 To 4 * Integer.Parse(strnbr) Step 3
 
-                tx.ecrire(fic, "Cellule        : " & tx.mot(i, adresse & ComboBox1.Text & ".prf"))
-                tx.ecrire(fic, "Touche Clavier : " & tx.mot(i + 1, adresse & ComboBox1.Text & ".prf"))
-                tx.ecrire(fic, "Code SIL       : " & tx.mot(i + 2, adresse & ComboBox1.Text & ".prf"))
-                If tx.mot(i + 3, adresse & ComboBox1.Text & ".prf")(0) = "T" Then
+                tx.ecrire(fic, "Cellule        : " & tx.mot(i, AdressePRF & "\" & ComboBox1.Text & ".prf"))
+                tx.ecrire(fic, "Touche Clavier : " & tx.mot(i + 1, AdressePRF & "\" & ComboBox1.Text & ".prf"))
+                tx.ecrire(fic, "Code SIL       : " & tx.mot(i + 2, AdressePRF & "\" & ComboBox1.Text & ".prf"))
+                If Mid(tx.mot(i + 3, AdressePRF & "\" & ComboBox1.Text & ".prf"), 1, 1) = "T" Then
                     tx.ecrire(fic, "Envoyer si null: Oui")
                 Else
                     tx.ecrire(fic, "Envoyer si null: Non")
                 End If
-                If tx.mot(i + 3, adresse & ComboBox1.Text & ".prf")(1) = "H" Then
+                If Mid(tx.mot(i + 3, AdressePRF & "\" & ComboBox1.Text & ".prf"), 2, 1) = "H" Then
                     tx.ecrire(fic, "Exclure du total:Oui")
                 Else
                     tx.ecrire(fic, "Exclure du total:Non")
                 End If
-                If tx.mot(i + 3, adresse & ComboBox1.Text & ".prf")(2) = "R" Then
+                If Mid(tx.mot(i + 3, AdressePRF & "\" & ComboBox1.Text & ".prf"), 3, 1) = "R" Then
                     tx.ecrire(fic, "Reference 100%:Oui")
                 Else
                     tx.ecrire(fic, "Reference 100%:Non")

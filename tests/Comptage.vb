@@ -51,6 +51,8 @@ Public Class Comptage
             Banc.Touche(f, "llnb")
             Assert.Equal("2 1 1 = 2 0  % 50  % 50  %", Valeurs(f))
             Assert.False(f.Label6.Enabled)
+            f.Button17.PerformClick()
+            Assert.Equal("2 1 0 = 2 100  % 50  % 0", Valeurs(f))
         End Using
     End Sub
 
@@ -68,7 +70,7 @@ Public Class Comptage
     <Fact>
     Public Sub La_limite_de_cellules_demande_s_il_faut_continuer()
         Using b As New Banc
-            Dim f = Valider(b, "Test|2|Lympho|l|LYM|NIC|Neutro|n|PNN|NIC|2|" & vbLf)
+            Dim f = Valider(b, "Test|2|Lympho|l|LYM|NI|Neutro|n|PNN|NIC|2|" & vbLf)
             Banc.Touche(f, "ln")
             b.Repondre(DialogResult.No)
             Banc.Touche(f, "n")
@@ -84,7 +86,7 @@ Public Class Comptage
     Public Sub Corriger_annule_la_derniere_touche_et_Effacer_remet_a_zero()
         Using b As New Banc
             Dim f = Valider(b, "Test|3|Lympho|l|LYM|NIC|Neutro|n|PNN|NIC|Blastes|b|BLA|NIC|0|" & vbLf)
-            Banc.Touche(f, "nnl")
+            Banc.Touche(f, "nnlx")
             f.Button17.PerformClick()
             Assert.Equal("0 2 0 = 2 0 100  % 0", Valeurs(f))
             f.Button16.PerformClick()

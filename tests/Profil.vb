@@ -84,6 +84,9 @@ Public Class Profil
     <Fact>
     Public Sub Extraire_ecrit_profil_txt_et_Supprimer_efface_le_profil()
         Using b As New Banc
+            b.Ecrire("VALVOTRO.ini", "C:\VALVOTRO|C:\VALVOTRO\SIL|VALVOTRO|N|600000|C:\VALVOTRO\PRF" & vbLf)
+            b.Ecrire("PRF\Formule.prf", b.Lire("Formule.prf"))
+            File.Delete(Banc.A & "Formule.prf")
             Ouvrir(b, Sub(p)
                           p.ComboBox1.Text = "Formule"
                           p.Button7.PerformClick()
@@ -93,7 +96,54 @@ Public Class Profil
             Dim extrait = File.ReadAllLines(Banc.A & "profil.txt")
             Assert.Equal({"Profil : Formule", "", "Nombre de cellules : 5", "", "Cellule        : Neutrophiles", "Touche Clavier : n", "Code SIL       : PNN", "Envoyer si null: Non", "Exclure du total:Non", "Reference 100%:Non"}, extrait.Take(10))
             Assert.Equal(5, extrait.Count(Function(l) l.StartsWith("Cellule")))
-            Assert.Null(b.Lire("Formule.prf"))
+            Assert.Null(b.Lire("PRF\Formule.prf"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Baisser_puis_remonter_le_nombre_de_cellules_garde_les_cellules_restantes()
+        Using b As New Banc
+            Dim quatrieme As String = Nothing
+            Ouvrir(b, Sub(p)
+                          p.ComboBox1.Text = "Formule"
+                          p.Button7.PerformClick()
+                          p.NumericUpDown1.Value = 4
+                          p.NumericUpDown1.Value = 5
+                          quatrieme = p.TextBox1.Text
+                          p.NumericUpDown1.Value = 4
+                          p.NumericUpDown1.Value = 3
+                          p.Button3.PerformClick()
+                      End Sub)
+            Assert.Equal("Eosinophiles", quatrieme)
+            Assert.Equal({"Profil sauvegardé"}, b.Messages)
+            Assert.Equal("Formule|3|Neutrophiles|n|PNN|NIC|Lymphocytes|l|LYM|NIC|Monocytes|m|MONO|NIC|100|", b.Lire("Formule.prf").Trim())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Reference_et_SansDoublon_ne_passent_ni_a_une_cellule_vide_ni_au_profil_suivant()
+        Using b As New Banc
+            b.Ecrire("Ref.prf", "Ref|2|Lympho|l|LYM|NIR|Neutro|n|PNN|NIC|0|" & vbCrLf & "SansDoublon" & vbCrLf)
+            Dim celluleVide, referenceLibre As Boolean
+            Ouvrir(b, Sub(p)
+                          p.ComboBox1.Text = "Ref"
+                          p.Button7.PerformClick()
+                          p.Button3.PerformClick()
+                          p.CheckBox5.Checked = False
+                          p.Button3.PerformClick()
+                          p.Button1.PerformClick()
+                          p.NumericUpDown1.Value = 3
+                          p.CheckBox1.Checked = True
+                          p.Button1.PerformClick()
+                          celluleVide = Not p.CheckBox1.Checked
+                          p.ComboBox1.Text = "Formule"
+                          p.Button7.PerformClick()
+                          referenceLibre = p.CheckBox4.Enabled
+                      End Sub)
+            Assert.Equal({"Profil sauvegardé", "Profil sauvegardé"}, b.Messages)
+            Assert.Equal("Ref|2|Lympho|l|LYM|NIR|Neutro|n|PNN|NIC|0|", b.Lire("Ref.prf").Trim())
+            Assert.True(celluleVide)
+            Assert.True(referenceLibre)
         End Using
     End Sub
 
