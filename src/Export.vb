@@ -45,8 +45,8 @@ Public Class Export
 
         If Not VerifChamps() Then Exit Sub
 
-        ' EstSauf stays 1 after a save until init runs again, so the same result is not appended
-        ' twice.
+        ' sauveResu sets EstSauf to 1 once the line is written, and it stays 1 until init runs
+        ' again, so the same result is not appended twice.
         If EstSauf = 0 Then
             Me.Cursor = Cursors.WaitCursor
             Call sauveResu()
@@ -56,7 +56,6 @@ Public Class Export
             If ComboBox6.Text <> vbNullString Then Call AjoutComm(ComboBox6)
             If ComboBox7.Text <> vbNullString Then Call AjoutComm(ComboBox7)
             If ComboBox8.Text <> vbNullString Then Call AjoutComm(ComboBox8)
-            EstSauf = 1
             Me.Cursor = Cursors.Default
         Else
             MessageBox.Show("Le résultat a déja été sauvegardé", "Attention", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -68,7 +67,7 @@ Public Class Export
 
         Me.Cursor = Cursors.WaitCursor
 
-        If Not VerifChamps() Then Exit Sub
+        If Not VerifChamps() Then Me.Cursor = Cursors.Default : Exit Sub
 
         Me.Cursor = Cursors.WaitCursor
         ' Exporting saves the record first if the Save button has not been used.
@@ -223,7 +222,7 @@ Public Class Export
                 Next
             End If
         Catch ex As Exception
-
+            Tx.Log(FicLog, "Export - EcritComm")
         End Try
     End Sub
 
@@ -335,8 +334,8 @@ Public Class Export
 
         Try
 
-            ' Any year divisible by 4 counts: 2024 gives True, 2023 gives False.
-            If An Mod 4 = 0 Then
+            ' Gregorian rule: 2024 and 2000 give True, 2023 and 1900 give False.
+            If An Mod 4 = 0 And (An Mod 100 <> 0 Or An Mod 400 = 0) Then
                 Anneebi = True
             Else
                 Anneebi = False
@@ -401,7 +400,7 @@ Public Class Export
                         MessageBox.Show("verifiez la date", "Attention", MessageBoxButtons.OK)
                         cpt = cpt + 1
                     Else
-                        GoodForm = True
+                        GoodForm = (cpt = 1)
                         Exit Function
                     End If
                 End If
@@ -620,6 +619,7 @@ Public Class Export
             Imprimeur.Start()
 
         Catch ex As Exception
+            FileClose()
             Tx.Log(FicLog, "Export - ImpressionFinale")
         End Try
 
@@ -651,6 +651,7 @@ Public Class Export
             buffer = buffer & OPER
 
             Tx.ecrire(FicArchive, buffer)
+            EstSauf = 1
 
             MessageBox.Show("le patient a été sauvegardé", "Attention", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -785,6 +786,7 @@ Public Class Export
             MessageBox.Show("L'exportation des résultats s'est faite correctement", "Attention", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Catch ex As Exception
+            MessageBox.Show("le dossier cible pour l'envoi vers le SIL est inaccessible", "Attention", MessageBoxButtons.OK)
             Tx.Log(FicLog, "Export - Exportation")
         End Try
 
@@ -801,9 +803,9 @@ Public Class Export
         iFicOk = 0
 
         Try
-            ' hh is the 12-hour clock, so a morning and an evening export can share a stamp; the
-            ' loop below then adds a counter.
-            hhmmss = Date.Now.ToString("yyMMddhhmmss")
+            ' HH is the 24-hour clock; the loop below adds a counter while a file with this stamp
+            ' is still in the folder.
+            hhmmss = Date.Now.ToString("yyMMddHHmmss")
 
             ficcol = "C:\VALVOTRO"
             nomfic = ficcol & "\VALVOTRO_" & hhmmss & ".txt"

@@ -208,6 +208,7 @@ Public Class ResuArchive
         ChampsAccents = TX.mot(2, adresse & "VALVOTRO.ini")
 
         Fichier = creerFiche(1)
+        If Fichier Is Nothing Then Exit Sub
 
         test = Fichier.Split(separateur)
 
@@ -319,14 +320,15 @@ Public Class ResuArchive
 
             StockA = Nothing
 
-            ' If the move fails, only a log entry is written, with no message, and the file stays
-            ' in C:\VALVOTRO.
+            ' If the move fails, the message below tells the user, and the file stays in
+            ' C:\VALVOTRO.
             My.Computer.FileSystem.MoveFile(Fichier, Dossier & "\" & Entete)
 
             MessageBox.Show("L'exportation des résultats s'est faite correctement", "Attention", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Catch ex As Exception
 
+            MessageBox.Show("le dossier cible pour l'envoi vers le SIL est inaccessible", "Attention", MessageBoxButtons.OK)
             TX.Log(FicLog, "ResuArchive - Exportation")
 
         End Try
@@ -344,9 +346,9 @@ Public Class ResuArchive
 
         variable = Nothing
 
-        ' "hh" is a 12-hour clock, so a morning and an evening run can share a stamp. The loop
-        ' below handles that clash as well as same-second clashes.
-        numFic = Now.ToString("yyMMddhhmmss")
+        ' "HH" is the 24-hour clock, so only runs in the same second share a stamp; the loop
+        ' below adds a counter while a file with this stamp is still in the folder.
+        numFic = Now.ToString("yyMMddHHmmss")
 
         nomRep = "C:\VALVOTRO"
 
@@ -377,7 +379,7 @@ Public Class ResuArchive
                 End If
 
                 ' A clash appends the counter, starting at 2, directly after the stamp, e.g.
-                ' VALVOTRO_yyMMddhhmmss2.txt.
+                ' VALVOTRO_yyMMddHHmmss2.txt.
                 nomFic = nomRep & "\VALVOTRO_" & numFic & CStr(num) & ".txt"
 
             End While
@@ -624,6 +626,7 @@ Public Class ResuArchive
 
         Catch ex As Exception
 
+            FileClose(acces)
             TX.Log(FicLog, "ResuARchive - ImpresionFinale")
 
         End Try

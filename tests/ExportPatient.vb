@@ -128,6 +128,20 @@ Public Class ExportPatient
             Assert.Equal("L|1||6", lignes(5))
             Assert.Equal(6, lignes.Length)
             Assert.Equal(2, b.Messages.FindAll(Function(m) m = "L'exportation des résultats s'est faite correctement").Count)
+            Assert.Single(b.Lire("Encours.sav").Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Transmettre_vers_un_dossier_SIL_inaccessible_le_dit()
+        Using b As New Banc
+            ' No folder can be made under /proc, so the SIL folder is out of reach.
+            b.Ecrire("VALVOTRO.ini", "C:\VALVOTRO|/proc/SIL|VALVOTRO|N|600000|C:\VALVOTRO" & vbLf)
+            Compter(b, Sub(e)
+                           Patient(e, "DUPONT", "Jean", "07", "05", "1980", "T1")
+                           e.Button3.PerformClick()
+                       End Sub)
+            Assert.Equal({"le patient a été sauvegardé", "le dossier cible pour l'envoi vers le SIL est inaccessible"}, b.Messages)
         End Using
     End Sub
 

@@ -67,4 +67,32 @@ Public Class Parametres
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Renvoyer_sans_fiche_possible_ou_vers_un_dossier_SIL_inaccessible_le_dit()
+        Using b As New Banc
+            b.Ecrire("Encours.sav", "01/02/2026|T1|MARTIN|Paul|01|02|1950|Formule|1|1|Neutrophiles|PNN|1|100  %||^^^^|ADMIN" & vbCrLf)
+            Dim f = b.Demarrer()
+            b.Quand(Of VALVOTRO.Archives)(Sub(a)
+                                              a.ComboBox1.SelectedItem = "Encours"
+                                              a.ListBox1.SelectedIndex = 0
+                                              a.Button1.PerformClick()
+                                              a.Button2.PerformClick()
+                                          End Sub)
+            b.Quand(Of VALVOTRO.ResuArchive)(Sub(r)
+                                                 ' Folders in place of this second's record files leave creerFiche no file to create.
+                                                 Dim fiches = Enumerable.Range(0, 5).Select(Function(k) Banc.A & "VALVOTRO_" & Date.Now.AddSeconds(k).ToString("yyMMddHHmmss") & ".txt").ToList()
+                                                 fiches.ForEach(Sub(d) Directory.CreateDirectory(d))
+                                                 r.Button3.PerformClick()
+                                                 fiches.ForEach(Sub(d) Directory.Delete(d))
+                                                 ' No folder can be made under /proc, so the SIL folder is out of reach.
+                                                 b.Ecrire("VALVOTRO.ini", "C:\VALVOTRO|/proc/SIL|VALVOTRO|N|600000|C:\VALVOTRO" & vbLf)
+                                                 r.Button3.PerformClick()
+                                                 r.Button1.PerformClick()
+                                             End Sub)
+            f.ArchivesToolStripMenuItem.PerformClick()
+            Assert.Equal(2, b.Messages.FindAll(Function(m) m = "le dossier cible pour l'envoi vers le SIL est inaccessible").Count)
+            Assert.DoesNotContain("L'exportation des résultats s'est faite correctement", b.Messages)
+        End Using
+    End Sub
+
 End Class
