@@ -58,9 +58,9 @@ Public Class listes
                 ' The type must include the leading dot, for example ".txt", because GetExtension
                 ' returns the dot with the extension.
                 If System.IO.Path.GetExtension(rep & "\" & ligne) = (type) Then
-                    ' Dropping the last 4 characters removes the whole extension only when it is
-                    ' three letters long. For example, "C:\d\notes.txt" becomes "notes".
-                    liste.Items.Add(System.IO.Path.GetFileName(rep & " \ " & ligne.Substring(0, ligne.Length - 4)))
+                    ' Dropping as many characters as the type has removes the extension. For
+                    ' example, "C:\d\notes.txt" becomes "notes".
+                    liste.Items.Add(System.IO.Path.GetFileName(rep & " \ " & ligne.Substring(0, ligne.Length - type.Length)))
                 End If
             Next
         Catch ex As System.Exception

@@ -149,7 +149,7 @@ Public Class textes
             FileClose(n)
             Return La_ligne
         Else
-            End
+            Return Nothing
         End If
     End Function
 
@@ -173,7 +173,7 @@ Public Class textes
             FileClose(n)
             Return v
         Else
-            End
+            Return Nothing
         End If
     End Function
 
@@ -366,8 +366,8 @@ Public Class textes
         ' le sens: 0 c'est egale 1 c'est plus grand et -1 signifie plus petit ou 
         Dim i, j, y, x As Integer
         Dim nl As Integer = NbLignes(nom)
-        ' The column count comes from the first line only. A later line with fewer pipe-separated
-        ' fields throws while loading.
+        ' The column count comes from the first line only. A later line with fewer fields throws
+        ' while loading.
         Dim col As Integer = NbSeparateur(nom, charactere) + 1
         Dim CoF As Integer = FreeFile()
         Dim ems As String
@@ -375,7 +375,7 @@ Public Class textes
         ' used and the last index stays empty.
         Dim tst(nl, col) As String
         Dim maemp(col) As String
-        Dim separators() As Char = New Char() {"|"}
+        Dim separators() As Char = New Char() {charactere}
         Dim MyList() As String
         FileOpen(CoF, nom, OpenMode.Input)
         For j = 0 To nl - 1
@@ -457,7 +457,7 @@ Public Class textes
     ''' <summary>
     ''' Rotates when the file's creation day-of-month differs from today's. Only Day is compared, so
     ''' a file made on the same day of another month is kept. The previous log goes to nom &amp;
-    ''' ".veille".
+    ''' ".veille", in place of an older one.
     ''' </summary>
     Public Sub Log(ByVal nom As String, ByVal mot As String)
         Try
@@ -465,6 +465,7 @@ Public Class textes
                 creer(nom)
             End If
             If File.Exists(nom) = True And File.GetCreationTime(nom).Day <> Date.Now.Day Then
+                If File.Exists(nom & ".veille") Then File.Delete(nom & ".veille")
                 File.Move(nom, nom & ".veille")
                 creer(nom)
             End If

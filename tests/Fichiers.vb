@@ -9,6 +9,8 @@ Public Class Fichiers
             Assert.Equal("b", tx.mot(1, Banc.A & "t.txt"))
             Assert.Equal(Banc.A & "t.txt", tx.mot(7, Banc.A & "t.txt"))
             Assert.Null(tx.mot(0, Banc.A & "absent.txt"))
+            Assert.Null(tx.lire1(Banc.A & "absent.txt"))
+            Assert.Null(tx.lirex(Banc.A & "absent.txt", 1))
             Assert.Equal("d|e", tx.lirex(Banc.A & "t.txt", 3))
             Assert.Equal("a|b|c", tx.lirex(Banc.A & "t.txt", 9))
             Assert.Equal("d|e", tx.lignemot(0, "d", Banc.A & "t.txt"))
@@ -17,6 +19,22 @@ Public Class Fichiers
             Assert.True(tx.estvide(Banc.A & "vide.txt"))
             tx.supprimmeLigne(Banc.A & "t.txt", "a|b|c")
             Assert.Equal({"", "d|e"}, File.ReadAllLines(Banc.A & "t.txt"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Textes_trie_sur_son_separateur_et_tourne_le_journal_chaque_jour()
+        Using b As New Banc
+            Dim tx As New VALVOTRO.textes
+            b.Ecrire("tri.txt", "b;2" & vbCrLf & "a;1" & vbCrLf)
+            tx.trierFichier(Banc.A & "tri.txt", 0, ";"c, 1)
+            Assert.Equal({"a;1", "b;2"}, File.ReadAllLines(Banc.A & "tri.txt"))
+            b.Ecrire("j.log", "avant-hier" & vbCrLf)
+            b.Ecrire("j.log.veille", "plus ancien" & vbCrLf)
+            File.SetLastWriteTime(Banc.A & "j.log", Date.Now.AddDays(-2))
+            tx.Log(Banc.A & "j.log", "aujourd'hui")
+            Assert.Equal("avant-hier", b.Lire("j.log.veille").TrimEnd())
+            Assert.Equal("aujourd'hui", b.Lire("j.log").TrimEnd())
         End Using
     End Sub
 
