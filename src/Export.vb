@@ -14,7 +14,7 @@ Public Class Export
     Dim nbrprf As String
     Dim nomprf As String
     Dim totalCompte As String
-    Dim adresse As String = "C:\VALVOTRO" & "\"
+    Dim adresse As String = "C:\VALVOTRO\"
     Dim FicTmp As String = adresse & "VALVOTRO.tmp"
     Dim FicArchive As String
     Dim FicOption As String = adresse & "VALVOTRO.ini"
@@ -478,8 +478,6 @@ Public Class Export
 
             Dim i As Integer
 
-            Dim sex As String
-
             Dim FLP As Integer = FreeFile() ' N° de fichier suivant.
 
             Dim nomPatient As String = TextBox6.Text
@@ -668,26 +666,21 @@ Public Class Export
         ' the H record.
         Dim repasil As String = Tx.mot(1, FicOption)
         Dim EmeAdresse As String
-        Dim nbr_cel As String = "0"
-        Dim nc As String
+        Dim nbrTrames As Integer = 0
         Dim i As Integer
         Dim cellulesVariables As String = Nothing
 
         Dim nomfic As String
-        Dim nouveau As String
         Dim lesfic() As String
 
-        Dim ta As String
-
         Dim CmmtPtr(0 To 4) As String
-        Dim com As String = Tx.mot(2, adresse & "VALVOTRO.ini")
+        Dim texteH As String = Tx.mot(2, adresse & "VALVOTRO.ini")
         Dim TraAstm As String = Nothing
 
         EmeAdresse = creerFiche(1)
         If EmeAdresse Is Nothing Then Exit Sub
 
-        nouveau = EmeAdresse
-        lesfic = nouveau.Split(CChar("\"))
+        lesfic = EmeAdresse.Split("\"c)
         ' The path is C:\VALVOTRO\name.txt, so splitting on "\" gives "C:", "VALVOTRO" and the file
         ' name at index 2. A deeper folder in creerFiche would shift this index.
         nomfic = lesfic(2)
@@ -705,18 +698,17 @@ Public Class Export
 
             '*************************************************************************************************
 
-            TraAstm = ASTM.TRAME_H_RESU("VALVOTRO", com, "A2.2")
+            TraAstm = ASTM.TRAME_H_RESU("VALVOTRO", texteH, "A2.2")
             Call Tx.ecrire(EmeAdresse, TraAstm)
-            ' nbr_cel is a String; "+ 1" converts it to a number and back, so it counts the
-            ' records written so far.
-            nbr_cel = nbr_cel + 1
+            ' nbrTrames counts the records written so far.
+            nbrTrames = nbrTrames + 1
             TraAstm = Nothing
 
             '*************************************************************************************************
 
             TraAstm = ASTM.TRAME_P_RESU(TextBox9.Text, TextBox6.Text, TextBox7.Text, ComboBox3.Text, ComboBox2.Text, ComboBox1.Text)
             Call Tx.ecrire(EmeAdresse, TraAstm)
-            nbr_cel = nbr_cel + 1
+            nbrTrames = nbrTrames + 1
             TraAstm = Nothing
 
             '*************************************************************************************************
@@ -735,7 +727,7 @@ Public Class Export
 
             TraAstm = ASTM.TRAME_OBR_RESU(TextBox9.Text, cellulesVariables)
             Call Tx.ecrire(EmeAdresse, TraAstm)
-            nbr_cel = nbr_cel + 1
+            nbrTrames = nbrTrames + 1
             TraAstm = Nothing
 
             '************************************************************************************* OBX !
@@ -746,7 +738,7 @@ Public Class Export
                 ' is percent^absolute.
                 TraAstm = ASTM.TRAME_OBX_RESU(i + 1, "NM", listeCodeCell(i) & "-" & nomprf, listeValeurPourcent(i) & "^" & listeValeurAbs(i), OPER)
                 Call Tx.ecrire(EmeAdresse, TraAstm)
-                nbr_cel = nbr_cel + 1
+                nbrTrames = nbrTrames + 1
                 TraAstm = Nothing
 
             Next
@@ -768,15 +760,15 @@ Public Class Export
             If TraAstm <> vbNullString Then
                 TraAstm = ASTM.TRAME_C_RESU(TraAstm)
                 Call Tx.ecrire(EmeAdresse, TraAstm)
-                nbr_cel = nbr_cel + 1
+                nbrTrames = nbrTrames + 1
                 TraAstm = Nothing
             End If
 
             ' The count passed includes the L record itself. H, P, O, three R records and a C
             ' record make 7, so 8 is passed.
-            TraAstm = ASTM.TRAME_L_RESU(nbr_cel + 1)
+            TraAstm = ASTM.TRAME_L_RESU(nbrTrames + 1)
             Call Tx.ecrire(EmeAdresse, TraAstm)
-            nbr_cel = nbr_cel + 1
+            nbrTrames = nbrTrames + 1
             TraAstm = Nothing
 
             '*************************************************************************************************
@@ -794,21 +786,19 @@ Public Class Export
 
     Private Function creerFiche(ByVal num As Integer) As String
 
-        Dim hhmmss As String = Nothing
+        Dim horodatage As String = Nothing
         Dim nomfic As String
-        Dim tempo As String
         Dim ficcol As String
-        Dim adressefichier As String
 
         iFicOk = 0
 
         Try
             ' HH is the 24-hour clock; the loop below adds a counter while a file with this stamp
             ' is still in the folder.
-            hhmmss = Date.Now.ToString("yyMMddHHmmss")
+            horodatage = Date.Now.ToString("yyMMddHHmmss")
 
             ficcol = "C:\VALVOTRO"
-            nomfic = ficcol & "\VALVOTRO_" & hhmmss & ".txt"
+            nomfic = ficcol & "\VALVOTRO_" & horodatage & ".txt"
 
             Try
 
@@ -817,17 +807,8 @@ Public Class Export
                     ' The first collision gives num = 2 and the name VALVOTRO_<stamp>2.txt, then 3,
                     ' and so on until a name is free.
                     num = num + 1
-                    If num < 10 Then
-                        tempo = "000"
-                    ElseIf num < 100 Then
-                        tempo = "00"
-                    ElseIf num < 1000 Then
-                        tempo = "0"
-                    Else
-                        tempo = vbNullString
-                    End If
 
-                    nomfic = ficcol & "\VALVOTRO_" & hhmmss & num & ".txt"
+                    nomfic = ficcol & "\VALVOTRO_" & horodatage & num & ".txt"
 
                 End While
 

@@ -1,8 +1,6 @@
 Imports System.IO
 Public Class ResuArchive
     Dim TX As New textes
-    Dim LS As New listes
-    Dim Exp As Archives
     Dim phrase As String
     Dim fiche As String
     Dim ligne As Integer
@@ -14,8 +12,7 @@ Public Class ResuArchive
     ''' once, not a null reference.
     ''' </summary>
     Dim Patients As patient = Nothing
-    Private LST As New listes
-    Private TXT As New textes
+    Private LS As New listes
     Private ASTM As ASTM = New ASTM()
 
     Public Structure COM
@@ -164,11 +161,11 @@ Public Class ResuArchive
 
         Dim Fic As String = adresse & "Lst.tmp"
 
-        TXT.initFic(Fic)
+        TX.initFic(Fic)
 
         ImpressionFinale(Fic)
 
-        LST.chargementListe(Fic, ListBox1)
+        LS.chargementListe(Fic, ListBox1)
 
     End Sub
 
@@ -179,17 +176,16 @@ Public Class ResuArchive
 
 
         Dim Dossier As String
-        Dim ChampsAccents As String
-        Dim iteration As String
+        Dim texteH As String
+        Dim nbrTrames As Integer
         Dim stockageN As String
         Dim Fichier As String         'Fichier où sont recopiés les champs alphanumériques
         Dim i As Integer
-        Dim Entete As String
+        Dim nomfic As String
 
 
-        Dim separat As String = "\"
-        Dim separateur() As Char = separat.ToCharArray
-        Dim test() As String
+        Dim separateur() As Char = {"\"c}
+        Dim lesfic() As String
 
         Dim COMMENT(4) As String
 
@@ -205,19 +201,19 @@ Public Class ResuArchive
         Dossier = TX.mot(1, FicOption)  'On récupère le dossier dans lequel on devra déposer le fichier d'exportation à partir da fichier 
         'de spécif et point info est dans le fichier VALVOTRO.imi
 
-        ChampsAccents = TX.mot(2, adresse & "VALVOTRO.ini")
+        texteH = TX.mot(2, adresse & "VALVOTRO.ini")
 
         Fichier = creerFiche(1)
         If Fichier Is Nothing Then Exit Sub
 
-        test = Fichier.Split(separateur)
+        lesfic = Fichier.Split(separateur)
 
         ' Splitting on "\" leaves the bare file name in the third part, e.g.
         ' "C:\VALVOTRO\VALVOTRO_x.txt" gives "VALVOTRO_x.txt". This holds only while creerFiche
         ' builds its path exactly one folder deep.
-        Entete = test(2)
+        nomfic = lesfic(2)
 
-        iteration = 0
+        nbrTrames = 0
         stockageN = Nothing
 
         StockA = Nothing
@@ -225,11 +221,11 @@ Public Class ResuArchive
         Try
 
 
-            StockA = ASTM.TRAME_H_RESU("VALVOTRO", ChampsAccents, "A2.2")
+            StockA = ASTM.TRAME_H_RESU("VALVOTRO", texteH, "A2.2")
 
             TX.ecrire(Fichier, StockA)
 
-            iteration = iteration + 1   'REgarde quelle ligne est à copier dans le fichier
+            nbrTrames = nbrTrames + 1   'REgarde quelle ligne est à copier dans le fichier
 
             StockA = Nothing
 
@@ -237,7 +233,7 @@ Public Class ResuArchive
 
             TX.ecrire(Fichier, StockA)
 
-            iteration = iteration + 1
+            nbrTrames = nbrTrames + 1
 
             StockA = Nothing
 
@@ -260,7 +256,7 @@ Public Class ResuArchive
 
             TX.ecrire(Fichier, StockA)
 
-            iteration = iteration + 1
+            nbrTrames = nbrTrames + 1
 
             StockA = Nothing
 
@@ -272,7 +268,7 @@ Public Class ResuArchive
 
                 TX.ecrire(Fichier, StockA)
 
-                iteration = iteration + 1
+                nbrTrames = nbrTrames + 1
 
                 StockA = Nothing
 
@@ -303,26 +299,26 @@ Public Class ResuArchive
 
                 TX.ecrire(Fichier, StockA)
 
-                iteration = iteration + 1
+                nbrTrames = nbrTrames + 1
 
                 StockA = Nothing
 
             End If
 
-            ' iteration counts the records already written, so the L record gets its own line
+            ' nbrTrames counts the records already written, so the L record gets its own line
             ' number. For example, two cells and no comment write H, P, OBR and two OBX, which is
             ' 5, so L is given 6.
-            StockA = ASTM.TRAME_L_RESU(iteration + 1)
+            StockA = ASTM.TRAME_L_RESU(nbrTrames + 1)
 
             TX.ecrire(Fichier, StockA)
 
-            iteration = iteration + 1
+            nbrTrames = nbrTrames + 1
 
             StockA = Nothing
 
             ' If the move fails, the message below tells the user, and the file stays in
             ' C:\VALVOTRO.
-            My.Computer.FileSystem.MoveFile(Fichier, Dossier & "\" & Entete)
+            My.Computer.FileSystem.MoveFile(Fichier, Dossier & "\" & nomfic)
 
             MessageBox.Show("L'exportation des résultats s'est faite correctement", "Attention", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
@@ -339,20 +335,17 @@ Public Class ResuArchive
 
     Private Function creerFiche(ByVal num As Integer) As String
 
-        Dim numFic As String
-        Dim variable As String
+        Dim horodatage As String
         Dim nomFic As String
         Dim nomRep As String
 
-        variable = Nothing
-
         ' "HH" is the 24-hour clock, so only runs in the same second share a stamp; the loop
         ' below adds a counter while a file with this stamp is still in the folder.
-        numFic = Now.ToString("yyMMddHHmmss")
+        horodatage = Now.ToString("yyMMddHHmmss")
 
         nomRep = "C:\VALVOTRO"
 
-        nomFic = nomRep & "\VALVOTRO_" & numFic & ".txt"
+        nomFic = nomRep & "\VALVOTRO_" & horodatage & ".txt"
 
         Try
 
@@ -360,27 +353,9 @@ Public Class ResuArchive
 
                 num = num + 1
 
-                If num < 10 Then
-
-                    variable = "000"
-
-                ElseIf num < 100 Then
-
-                    variable = "00"
-
-                ElseIf num < 1000 Then
-
-                    variable = "0"
-
-                Else
-
-                    variable = Nothing
-
-                End If
-
                 ' A clash appends the counter, starting at 2, directly after the stamp, e.g.
                 ' VALVOTRO_yyMMddHHmmss2.txt.
-                nomFic = nomRep & "\VALVOTRO_" & numFic & CStr(num) & ".txt"
+                nomFic = nomRep & "\VALVOTRO_" & horodatage & num & ".txt"
 
             End While
 
@@ -620,7 +595,7 @@ Public Class ResuArchive
             ' Only imprime.txt is sent to print. Lst.tmp is used only to fill the list box.
             If fichier = "imprime.txt" Then
 
-                TXT.ChargerProgMin("C:\WINDOWS\NOTEPAD.EXE /p", fichier)
+                TX.ChargerProgMin("C:\WINDOWS\NOTEPAD.EXE /p", fichier)
 
             End If
 
@@ -643,7 +618,7 @@ Public Class ResuArchive
 
         Dim Fic As String = "imprime.txt"
 
-        TXT.initFic(Fic)
+        TX.initFic(Fic)
 
         ImpressionFinale(Fic)
 
