@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
@@ -176,11 +175,9 @@ Partial Public Class Form1
         Try
             Dim strResu, file As String
             Dim i As Integer
-            Dim fichier As Integer
             Dim sep() As String
             Dim c() As Char = {"|"c}
             Dim bHorsTotal As Boolean
-            fichier = FreeFile()
             file = "C:\VALVOTRO\LANMERO.tmp"
             strResu = Nothing
             If System.IO.File.Exists(file) Then
@@ -361,13 +358,9 @@ Partial Public Class Form1
 
     Private Sub SonTouche()
         Try
-            Dim lpszSoundName As String
-            Dim uFlags As Integer
-            lpszSoundName = "C:\VALVOTRO\TOUCHE.wav"
             ' 3 combines SND_ASYNC (1) and SND_NODEFAULT (2): the sound does not block typing, and
             ' nothing plays if the file is missing.
-            uFlags = 3
-            sndPlaySound(lpszSoundName, uFlags)
+            sndPlaySound("C:\VALVOTRO\TOUCHE.wav", 3)
 
         Catch ex As Exception
             Beep()

@@ -346,12 +346,12 @@ Partial Public Class Form1
 
     Private Sub additionBloc(ByVal touche As Char)
         Try
-            Dim LaChoucarigolée As Integer = Asc(touche) ' code ASCII de la touche enfoncée
+            Dim codeTouche As Integer = Asc(touche) ' code ASCII de la touche enfoncée
             Dim i As Integer = 0
             Do
                 ' Every category whose letter matches is incremented, so a letter used twice
                 ' counts in both. The match is case-sensitive, and hidden boxes are scanned too.
-                If listelabelLettre(i).Text = ChrW(LaChoucarigolée) Then
+                If listelabelLettre(i).Text = ChrW(codeTouche) Then
                     listelabelValeur(i).Text = CStr(Integer.Parse(CStr(listelabelValeur(i).Text)) + 1)
                 End If
                 i = i + 1

@@ -776,15 +776,15 @@ Public Class Profils
     Private Sub sauvProfile()
         Dim chaine As String = Nothing
         Dim i As Integer = 0
-        Dim numfic As String
+        Dim nomfic As String
 
         Try
 
             With objprofile
-                numfic = AdressePRF & "\" & .NomProfil & ".prf"
+                nomfic = AdressePRF & "\" & .NomProfil & ".prf"
                 ' Si le profil existe déja on le supprime avant de le créer
-                If System.IO.File.Exists(numfic) Then
-                    Kill(numfic)
+                If System.IO.File.Exists(nomfic) Then
+                    Kill(nomfic)
                 End If
 
                 If CheckBox3.Checked = True Then
@@ -810,10 +810,10 @@ Public Class Profils
                 chaine = chaine & "|"
 
                 ' Sauvegarde
-                tx.creer(numfic)
-                tx.ecrire2(numfic, chaine)
+                tx.creer(nomfic)
+                tx.ecrire2(nomfic, chaine)
                 If SansDouble > 0 Then
-                    tx.ecrire(numfic, vbCrLf & "SansDoublon")
+                    tx.ecrire(nomfic, vbCrLf & "SansDoublon")
                 End If
 
             End With
@@ -829,8 +829,6 @@ Public Class Profils
     End Sub
 
     Private Sub celluleSuivante(ByVal sens As String)
-
-        Dim numfic As String = AdressePRF & "\" & ComboBox1.Text & ".prf"
 
         Try
 
@@ -883,22 +881,22 @@ Public Class Profils
 
     Private Sub SauvComm()
         Dim i As Integer = 0
-        Dim numfic As String
+        Dim nomfic As String
 
         Try
 
             With objprofile
-                numfic = AdressePRF & "\" & .NomProfil & ".com"
+                nomfic = AdressePRF & "\" & .NomProfil & ".com"
                 ' Si le profil existe déja on le supprime avant de le créer
-                If System.IO.File.Exists(numfic) Then
-                    Kill(numfic)
+                If System.IO.File.Exists(nomfic) Then
+                    Kill(nomfic)
                 End If
                 If ListBox1.Items.Count > 0 Then
 
-                    tx.creer(numfic)
+                    tx.creer(nomfic)
 
                     For i = 0 To ListBox1.Items.Count - 1
-                        tx.ecrire(numfic, CStr(ListBox1.Items(i)))
+                        tx.ecrire(nomfic, CStr(ListBox1.Items(i)))
                     Next
                 End If
             End With

@@ -184,8 +184,7 @@ Public Class textes
         Result = Result.Replace("è", "e")
         Result = Result.Replace("à", "a")
         Result = Result.Replace("ù", "u")
-        formatage = Result.ToLower
-        Return formatage
+        Return Result.ToLower
     End Function
 
     Public Function mot(ByVal place As Integer, ByVal nom As String) As String
@@ -325,11 +324,9 @@ Public Class textes
     Public Function mot2(ByVal place As Integer, ByVal nom As String) As String
         Dim separators() As Char = New Char() {"|"}
         Dim MyList() As String
-        Dim MyAffect As String
         ' Splits the string passed in, not a file. place is 0-based.
         MyList = nom.Split(separators)
-        MyAffect = MyList(place)
-        Return MyAffect
+        Return MyList(place)
     End Function
 
     Private Function DateToInteger(ByVal tex As String) As String
@@ -364,7 +361,7 @@ Public Class textes
 
     Public Sub trierFichier(ByVal nom As String, ByVal champ As Integer, ByVal charactere As Char, ByVal sens As Integer)
         ' le sens: 0 c'est egale 1 c'est plus grand et -1 signifie plus petit ou 
-        Dim i, j, y, x As Integer
+        Dim i, j, y As Integer
         Dim nl As Integer = NbLignes(nom)
         ' The column count comes from the first line only. A later line with fewer fields throws
         ' while loading.
