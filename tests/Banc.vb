@@ -9,7 +9,7 @@ Imports System.Runtime.InteropServices
 Public Class Banc
     Implements IDisposable
 
-    Public Const A As String = "C:\VALVOTRO\"
+    Public Const Adresse As String = "C:\VALVOTRO\"
     Public ReadOnly Dossier As String
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly erreurs As New List(Of Exception)
@@ -23,7 +23,7 @@ Public Class Banc
         Dossier = Path.Combine(Path.GetTempPath(), "valvotro-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Dossier)
         For Each f In Directory.GetFiles(Path.Combine(Path.GetDirectoryName(GetType(Banc).Assembly.Location), "VALVOTRO"))
-            File.Copy(f, Path.Combine(Dossier, A & Path.GetFileName(f)))
+            File.Copy(f, Path.Combine(Dossier, Adresse & Path.GetFileName(f)))
         Next
         Environment.CurrentDirectory = Dossier
         minuterie.Start()
@@ -31,12 +31,12 @@ Public Class Banc
 
     ''' <summary>Content of C:\VALVOTRO\name, or Nothing.</summary>
     Public Function Lire(ByVal nom As String) As String
-        If Not File.Exists(A & nom) Then Return Nothing
-        Return File.ReadAllText(A & nom)
+        If Not File.Exists(Adresse & nom) Then Return Nothing
+        Return File.ReadAllText(Adresse & nom)
     End Function
 
     Public Sub Ecrire(ByVal nom As String, ByVal texte As String)
-        File.WriteAllText(A & nom, texte)
+        File.WriteAllText(Adresse & nom, texte)
     End Sub
 
     ''' <summary>The next message box gets this answer (OK when none is queued).</summary>

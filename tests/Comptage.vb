@@ -1,4 +1,4 @@
-''' <summary>Jobs 4 to 8: profile choice, counting by keys, Corriger, Effacer, Exporter.</summary>
+''' <summary>Profile choice, counting by keys, Corriger, Effacer, Exporter.</summary>
 Public Class Comptage
 
     ''' <summary>Starts with the profile Test (given its .prf lines) validated.</summary>

@@ -1,4 +1,4 @@
-''' <summary>Job 9: the export dialog that Exporter opens on the counting screen.</summary>
+''' <summary>The export dialog that Exporter opens on the counting screen.</summary>
 Public Class ExportPatient
 
     ''' <summary>Starts, validates Formule and counts n, n, l, then opens the export dialog on which the action runs.</summary>

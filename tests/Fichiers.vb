@@ -1,4 +1,4 @@
-''' <summary>The rules of textes and listes that the jobs read their files through.</summary>
+''' <summary>The rules of textes and listes that the program reads its files through.</summary>
 Public Class Fichiers
 
     <Fact>
@@ -6,19 +6,19 @@ Public Class Fichiers
         Using b As New Banc
             Dim tx As New VALVOTRO.textes
             b.Ecrire("t.txt", "a|b|c" & vbCrLf & "" & vbCrLf & "d|e" & vbCrLf & "a|b|c" & vbCrLf)
-            Assert.Equal("b", tx.mot(1, Banc.A & "t.txt"))
-            Assert.Equal(Banc.A & "t.txt", tx.mot(7, Banc.A & "t.txt"))
-            Assert.Null(tx.mot(0, Banc.A & "absent.txt"))
-            Assert.Null(tx.lire1(Banc.A & "absent.txt"))
-            Assert.Null(tx.lirex(Banc.A & "absent.txt", 1))
-            Assert.Equal("d|e", tx.lirex(Banc.A & "t.txt", 3))
-            Assert.Equal("a|b|c", tx.lirex(Banc.A & "t.txt", 9))
-            Assert.Equal("d|e", tx.lignemot(0, "d", Banc.A & "t.txt"))
-            Assert.False(tx.estvide(Banc.A & "t.txt"))
+            Assert.Equal("b", tx.mot(1, Banc.Adresse & "t.txt"))
+            Assert.Equal(Banc.Adresse & "t.txt", tx.mot(7, Banc.Adresse & "t.txt"))
+            Assert.Null(tx.mot(0, Banc.Adresse & "absent.txt"))
+            Assert.Null(tx.lire1(Banc.Adresse & "absent.txt"))
+            Assert.Null(tx.lirex(Banc.Adresse & "absent.txt", 1))
+            Assert.Equal("d|e", tx.lirex(Banc.Adresse & "t.txt", 3))
+            Assert.Equal("a|b|c", tx.lirex(Banc.Adresse & "t.txt", 9))
+            Assert.Equal("d|e", tx.lignemot(0, "d", Banc.Adresse & "t.txt"))
+            Assert.False(tx.estvide(Banc.Adresse & "t.txt"))
             b.Ecrire("vide.txt", vbCrLf & vbCrLf)
-            Assert.True(tx.estvide(Banc.A & "vide.txt"))
-            tx.supprimmeLigne(Banc.A & "t.txt", "a|b|c")
-            Assert.Equal({"", "d|e"}, File.ReadAllLines(Banc.A & "t.txt"))
+            Assert.True(tx.estvide(Banc.Adresse & "vide.txt"))
+            tx.supprimmeLigne(Banc.Adresse & "t.txt", "a|b|c")
+            Assert.Equal({"", "d|e"}, File.ReadAllLines(Banc.Adresse & "t.txt"))
         End Using
     End Sub
 
@@ -27,12 +27,12 @@ Public Class Fichiers
         Using b As New Banc
             Dim tx As New VALVOTRO.textes
             b.Ecrire("tri.txt", "b;2" & vbCrLf & "a;1" & vbCrLf)
-            tx.trierFichier(Banc.A & "tri.txt", 0, ";"c, 1)
-            Assert.Equal({"a;1", "b;2"}, File.ReadAllLines(Banc.A & "tri.txt"))
+            tx.trierFichier(Banc.Adresse & "tri.txt", 0, ";"c, 1)
+            Assert.Equal({"a;1", "b;2"}, File.ReadAllLines(Banc.Adresse & "tri.txt"))
             b.Ecrire("j.log", "avant-hier" & vbCrLf)
             b.Ecrire("j.log.veille", "plus ancien" & vbCrLf)
-            File.SetLastWriteTime(Banc.A & "j.log", Date.Now.AddDays(-2))
-            tx.Log(Banc.A & "j.log", "aujourd'hui")
+            File.SetLastWriteTime(Banc.Adresse & "j.log", Date.Now.AddDays(-2))
+            tx.Log(Banc.Adresse & "j.log", "aujourd'hui")
             Assert.Equal("avant-hier", b.Lire("j.log.veille").TrimEnd())
             Assert.Equal("aujourd'hui", b.Lire("j.log").TrimEnd())
         End Using

@@ -1,4 +1,4 @@
-''' <summary>Job 2: the trial/licence dialog that guards the start.</summary>
+''' <summary>The trial/licence dialog that guards the start.</summary>
 Public Class Licence
 
     Private Const Essais As String = "Protection\essais.txt"

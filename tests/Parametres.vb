@@ -1,4 +1,4 @@
-''' <summary>Jobs 11 and 12: Options, then Archives and the report of an archived result.</summary>
+''' <summary>Options, then Archives and the report of an archived result.</summary>
 Public Class Parametres
 
     <Fact>
@@ -80,7 +80,7 @@ Public Class Parametres
                                           End Sub)
             b.Quand(Of VALVOTRO.ResuArchive)(Sub(r)
                                                  ' Folders in place of this second's record files leave creerFiche no file to create.
-                                                 Dim fiches = Enumerable.Range(0, 5).Select(Function(k) Banc.A & "VALVOTRO_" & Date.Now.AddSeconds(k).ToString("yyMMddHHmmss") & ".txt").ToList()
+                                                 Dim fiches = Enumerable.Range(0, 5).Select(Function(k) Banc.Adresse & "VALVOTRO_" & Date.Now.AddSeconds(k).ToString("yyMMddHHmmss") & ".txt").ToList()
                                                  fiches.ForEach(Sub(d) Directory.CreateDirectory(d))
                                                  r.Button3.PerformClick()
                                                  fiches.ForEach(Sub(d) Directory.Delete(d))

@@ -1,4 +1,4 @@
-''' <summary>Job 10: the Profils dialog, opened from the Paramétres menu.</summary>
+''' <summary>The Profils dialog, opened from the Paramétres menu.</summary>
 Public Class Profil
 
     Private Shared Function Ouvrir(ByVal b As Banc, ByVal action As Action(Of VALVOTRO.Profils)) As VALVOTRO.Form1
@@ -44,7 +44,7 @@ Public Class Profil
                                   p.Button3.PerformClick()
                               End Sub)
             Assert.Equal({"Le profil n'existe pas, il sera créé lors de la validation", "Profil sauvegardé"}, b.Messages.Select(Function(m) m.Trim()))
-            Assert.Equal({"Nouveau|2|Lympho|l|LYM|NIR|Neutro|n|PNN|THC|100|", "SansDoublon"}, File.ReadAllLines(Banc.A & "Nouveau.prf").Where(Function(l) l <> ""))
+            Assert.Equal({"Nouveau|2|Lympho|l|LYM|NIR|Neutro|n|PNN|THC|100|", "SansDoublon"}, File.ReadAllLines(Banc.Adresse & "Nouveau.prf").Where(Function(l) l <> ""))
             Assert.Equal("Normal", b.Lire("Nouveau.com").TrimEnd())
             Assert.Contains("Nouveau", f.ComboBox1.Items.Cast(Of Object).Select(Function(o) CStr(o)))
         End Using
@@ -86,14 +86,14 @@ Public Class Profil
         Using b As New Banc
             b.Ecrire("VALVOTRO.ini", "C:\VALVOTRO|C:\VALVOTRO\SIL|VALVOTRO|N|600000|C:\VALVOTRO\PRF" & vbLf)
             b.Ecrire("PRF\Formule.prf", b.Lire("Formule.prf"))
-            File.Delete(Banc.A & "Formule.prf")
+            File.Delete(Banc.Adresse & "Formule.prf")
             Ouvrir(b, Sub(p)
                           p.ComboBox1.Text = "Formule"
                           p.Button7.PerformClick()
                           p.Button9.PerformClick()
                           p.Button8.PerformClick()
                       End Sub)
-            Dim extrait = File.ReadAllLines(Banc.A & "profil.txt")
+            Dim extrait = File.ReadAllLines(Banc.Adresse & "profil.txt")
             Assert.Equal({"Profil : Formule", "", "Nombre de cellules : 5", "", "Cellule        : Neutrophiles", "Touche Clavier : n", "Code SIL       : PNN", "Envoyer si null: Non", "Exclure du total:Non", "Reference 100%:Non"}, extrait.Take(10))
             Assert.Equal(5, extrait.Count(Function(l) l.StartsWith("Cellule")))
             Assert.Null(b.Lire("PRF\Formule.prf"))

@@ -1,6 +1,6 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>Jobs 1, 3 and 13 to 18: start, login and rights, the menus, inactivity, new year, Quitter.</summary>
+''' <summary>Start, login and rights, the menus, inactivity, new year, Quitter.</summary>
 Public Class Programme
 
     <Fact>
@@ -41,7 +41,7 @@ Public Class Programme
             Dim f As New VALVOTRO.Form1
             f.Show()
             Assert.False(f.Visible)
-            Assert.False(File.Exists(Banc.A & "UT.db"))
+            Assert.False(File.Exists(Banc.Adresse & "UT.db"))
         End Using
     End Sub
 
@@ -65,7 +65,7 @@ Public Class Programme
         Using b As New Banc
             Dim f = b.Demarrer()
             f.AideToolStripMenuItem.PerformClick()
-            Assert.True(File.Exists(Banc.A & "VALVOTRO.pdf"))
+            Assert.True(File.Exists(Banc.Adresse & "VALVOTRO.pdf"))
             Assert.StartsWith("%PDF", b.Lire("VALVOTRO.pdf"))
             Assert.Equal({"Impossible d'ouvrir Internet Explorer"}, b.Messages)
         End Using
@@ -92,7 +92,7 @@ Public Class Programme
         Using b As New Banc
             b.Ecrire("Encours.sav", "ligne" & vbCrLf)
             Dim f = b.Demarrer()
-            Dim annee = Banc.A & Date.Now.Year & ".sav"
+            Dim annee = Banc.Adresse & Date.Now.Year & ".sav"
             Assert.DoesNotContain("Form1 - SauvAn", If(b.Lire("VALVOTRO.log"), ""))
             If Date.Now.Month = 1 Then
                 Assert.Equal("ligne" & vbCrLf, File.ReadAllText(annee))
