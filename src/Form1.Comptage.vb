@@ -24,7 +24,7 @@ Partial Public Class Form1
     Private FicLog As String
     Private clef As protection
     Private i_Ref100 As Integer
-    Private iSansDoublon As String
+    Private iSansDoublon As Integer
     Private sTabTouche() As String
     Private iIndexTabTouche As Integer
     Private cCharMem As Char
@@ -52,7 +52,7 @@ Partial Public Class Form1
                 End If
             End If
             'IDEM
-            If CDbl(iSansDoublon) = 1 And cCharMem = e.KeyChar And e.KeyChar <> cLettreRef Then
+            If iSansDoublon = 1 And cCharMem = e.KeyChar And e.KeyChar <> cLettreRef Then
                 Exit Sub
             Else
                 cCharMem = e.KeyChar
@@ -67,7 +67,7 @@ Partial Public Class Form1
                 ' cCharMem was set to this key just above, so this test reduces to: no-repeat mode
                 ' on, not the reference key, and a non-zero total. Each other key then counts at
                 ' most once until the reference key is pressed again.
-                If CDbl(iSansDoublon) = 1 And cCharMem = e.KeyChar And e.KeyChar <> cLettreRef AndAlso Integer.Parse(Label93.Text) <> 0 Then
+                If iSansDoublon = 1 And cCharMem = e.KeyChar And e.KeyChar <> cLettreRef AndAlso Integer.Parse(Label93.Text) <> 0 Then
                     If Not Array.Exists(sTabTouche, Function(item As String) item = cCharMem) Then
                         sTabTouche(iIndexTabTouche) = cCharMem
                         iIndexTabTouche += 1

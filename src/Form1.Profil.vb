@@ -124,9 +124,8 @@ Partial Public Class Form1
                 Temps = 0
             End If
 
-            ' The mode is stored as the string "0" or "1". ChrgProfile sets it again for each
-            ' loaded profile.
-            iSansDoublon = CStr(0) 'remise du compteur à zero, à la transition dial/fichier par lecture/addition
+            ' ChrgProfile sets the mode again for each loaded profile.
+            iSansDoublon = 0 'remise du compteur à zero, à la transition dial/fichier par lecture/addition
             cCharMem = Nothing
             cLettreRef = Nothing
 
@@ -251,15 +250,15 @@ Partial Public Class Form1
             Try
                 SansDoublon = tx.lirex(fichier, 2)
             Catch ex As Exception
-                iSansDoublon = CStr(0)
+                iSansDoublon = 0
             End Try
 
             ' The comparison is exact and case-sensitive. Any other text, or a failed read, leaves
             ' the mode off.
             If SansDoublon = "SansDoublon" Then
-                iSansDoublon = CStr(1)
+                iSansDoublon = 1
             Else
-                iSansDoublon = CStr(0)
+                iSansDoublon = 0
             End If
 
         Catch ex As Exception
