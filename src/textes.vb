@@ -366,52 +366,52 @@ Public Class textes
         ' The column count comes from the first line only. A later line with fewer fields throws
         ' while loading.
         Dim col As Integer = NbSeparateur(nom, charactere) + 1
-        Dim CoF As Integer = FreeFile()
-        Dim ems As String
+        Dim n As Integer = FreeFile()
+        Dim ligne As String
         ' VB array bounds are inclusive upper limits, so rows 0 to nl-1 and columns 0 to col-1 are
         ' used and the last index stays empty.
-        Dim tst(nl, col) As String
-        Dim maemp(col) As String
+        Dim tableau(nl, col) As String
+        Dim echange(col) As String
         Dim separators() As Char = New Char() {charactere}
         Dim MyList() As String
-        FileOpen(CoF, nom, OpenMode.Input)
+        FileOpen(n, nom, OpenMode.Input)
         For j = 0 To nl - 1
-            ems = LineInput(CoF)
-            MyList = ems.Split(separators)
+            ligne = LineInput(n)
+            MyList = ligne.Split(separators)
             For i = 0 To col - 1
-                tst(j, i) = MyList(i)
+                tableau(j, i) = MyList(i)
             Next
         Next
-        FileClose(CoF)
+        FileClose(n)
         For i = 0 To nl - 1
             For j = 0 To nl - 2
                 ' Bubble sort on column champ. DateToInteger turns "03/11/2021" into "20211103",
                 ' so a plain string compare follows date order. Neighbours swap only when
                 ' String.Compare returns exactly sens.
-                If String.Compare(DateToInteger(tst(j, champ)), DateToInteger(tst(j + 1, champ)), True) = sens Then
+                If String.Compare(DateToInteger(tableau(j, champ)), DateToInteger(tableau(j + 1, champ)), True) = sens Then
                     For y = 0 To col - 1
-                        maemp(y) = tst(j, y)
-                        tst(j, y) = tst(j + 1, y)
-                        tst(j + 1, y) = maemp(y)
+                        echange(y) = tableau(j, y)
+                        tableau(j, y) = tableau(j + 1, y)
+                        tableau(j + 1, y) = echange(y)
                     Next
                 End If
             Next
         Next
-        ' Between Kill and the last ecrire the records exist only in tst. creer must come first
+        ' Between Kill and the last ecrire the records exist only in tableau. creer must come first
         ' because ecrire appends only to an existing file.
         Kill(nom)
         creer(nom)
-        ems = Nothing
+        ligne = Nothing
         For j = 0 To nl - 1
             For i = 0 To col - 1
                 If i <> col - 1 Then
-                    ems += tst(j, i) & charactere
+                    ligne += tableau(j, i) & charactere
                 Else
-                    ems += tst(j, i)
+                    ligne += tableau(j, i)
                 End If
             Next
-            ecrire(nom, ems)
-            ems = Nothing
+            ecrire(nom, ligne)
+            ligne = Nothing
         Next
     End Sub
 
