@@ -921,8 +921,9 @@ Public Class Profils
 
 
             ' Like the load and save code, the fields are read from the file under AdressePRF.
-            Dim strnom As String = tx.mot(0, AdressePRF & "\" & ComboBox1.Text & ".prf")
-            Dim strnbr As String = tx.mot(1, AdressePRF & "\" & ComboBox1.Text & ".prf")
+            Dim fichierPrf As String = AdressePRF & "\" & ComboBox1.Text & ".prf"
+            Dim strnom As String = tx.mot(0, fichierPrf)
+            Dim strnbr As String = tx.mot(1, fichierPrf)
 
             tx.initFic(fic)
             tx.ecrire(fic, "Profil : " & strnom)
@@ -934,20 +935,21 @@ Public Class Profils
             ' 4. For 2 cells, i is 2 and then 6, and the next value of 10 passes the limit of 8.
             For i = 2 To 4 * Integer.Parse(strnbr) Step 3
 
-                tx.ecrire(fic, "Cellule        : " & tx.mot(i, AdressePRF & "\" & ComboBox1.Text & ".prf"))
-                tx.ecrire(fic, "Touche Clavier : " & tx.mot(i + 1, AdressePRF & "\" & ComboBox1.Text & ".prf"))
-                tx.ecrire(fic, "Code SIL       : " & tx.mot(i + 2, AdressePRF & "\" & ComboBox1.Text & ".prf"))
-                If Mid(tx.mot(i + 3, AdressePRF & "\" & ComboBox1.Text & ".prf"), 1, 1) = "T" Then
+                tx.ecrire(fic, "Cellule        : " & tx.mot(i, fichierPrf))
+                tx.ecrire(fic, "Touche Clavier : " & tx.mot(i + 1, fichierPrf))
+                tx.ecrire(fic, "Code SIL       : " & tx.mot(i + 2, fichierPrf))
+                Dim lettre As String = tx.mot(i + 3, fichierPrf)
+                If Mid(lettre, 1, 1) = "T" Then
                     tx.ecrire(fic, "Envoyer si null: Oui")
                 Else
                     tx.ecrire(fic, "Envoyer si null: Non")
                 End If
-                If Mid(tx.mot(i + 3, AdressePRF & "\" & ComboBox1.Text & ".prf"), 2, 1) = "H" Then
+                If Mid(lettre, 2, 1) = "H" Then
                     tx.ecrire(fic, "Exclure du total:Oui")
                 Else
                     tx.ecrire(fic, "Exclure du total:Non")
                 End If
-                If Mid(tx.mot(i + 3, AdressePRF & "\" & ComboBox1.Text & ".prf"), 3, 1) = "R" Then
+                If Mid(lettre, 3, 1) = "R" Then
                     tx.ecrire(fic, "Reference 100%:Oui")
                 Else
                     tx.ecrire(fic, "Reference 100%:Non")
